@@ -41,8 +41,8 @@ Public Class Form2
 
         Dim Ox As Integer = Form1.Location.X
         Dim Oy As Integer = Form1.Location.Y
-        Dim Sw = Screen.GetBounds(Form1).Width
-        Dim Sh = Screen.GetBounds(Form1).Height
+        Dim Sw = Screen.GetBounds(Form1).Right
+        Dim Sh = Screen.GetBounds(Form1).Bottom
 
         '-- Formを開く座標の決定
         Dim Dx As Integer
@@ -57,7 +57,7 @@ Public Class Form2
         Dim Dy As Integer
         If Oy > Sh - Me.Height Then
             Dy = Oy + Form1.Height - Me.Height
-        ElseIf Oy < Sh - Me.Height Then
+        Else
             Dy = Oy
         End If
 
@@ -140,8 +140,8 @@ Public Class Form2
                         Writer.WriteLine("ws = WScript.CreateObject('WScript.Shell');")
                         Writer.WriteLine("ln = ws.SpecialFolders('Startup') + '\\' + 'J_Tokei.lnk';")
                         Writer.WriteLine("sc = ws.CreateShortcut(ln);")
-                        ' The target comes from cscript's current directory, inherited from this
-                        ' process because no WorkingDirectory is set.
+                        ' The target comes from cscript's current directory, which is set to this
+                        ' program's folder below.
                         Writer.WriteLine("sc.TargetPath = ws.CurrentDirectory + '\\J_Tokei.exe';")
                         Writer.WriteLine("sc.Save();")
                         Writer.Close()
@@ -153,14 +153,16 @@ Public Class Form2
                         Dim psi As New ProcessStartInfo With {
                             .FileName = "cscript",
                             .Arguments = "//e:jscript """ & ExcPath & """",
+                            .WorkingDirectory = Application.StartupPath,
                             .WindowStyle = ProcessWindowStyle.Hidden
                         }
 
                         ' スクリプトの起動と終了を待つ
-                        Dim p As Process = Process.Start(psi)
-                        ' Waits at most 10 s; after that, success is judged only by whether the
-                        ' shortcut file exists.
-                        p.WaitForExit(10000)
+                        Using p As Process = Process.Start(psi)
+                            ' Waits at most 10 s; after that, success is judged only by whether the
+                            ' shortcut file exists.
+                            p.WaitForExit(10000)
+                        End Using
 
                         ' 作成したソースファイルの削除
                         IO.File.Delete(ExcPath)

@@ -20,7 +20,7 @@ Public Class JobTests
     Private Shared Sub Answer(formClass As String, reply As Action(Of Form))
         Dim poll As New Timer With {.Interval = 50}
         AddHandler poll.Tick, Sub()
-                                  Dim open = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = formClass)
+                                  Dim open = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.GetType().Name = formClass)
                                   If open IsNot Nothing Then poll.Dispose() : reply(open)
                               End Sub
         poll.Start()
@@ -131,13 +131,14 @@ Public Class JobTests
                                                       said = CStr(Hidden(box, "msgbox_text"))
                                                       box.Close()
                                                   End Sub)
+        Environment.CurrentDirectory = Path.GetTempPath()
         Main.Show()
         Dim dialog As New Form2
         dialog.Show()
         hear()
         dialog.Chk_StartUp.Checked = True
         Assert.Equal("スタートアップに登録しました。" & vbLf & vbLf & "\J_Tokei.lnk", said)
-        Assert.Equal(Path.Combine(Environment.CurrentDirectory, "J_Tokei.exe"), File.ReadAllText("/J_Tokei.lnk"))
+        Assert.Equal(Path.Combine(Application.StartupPath, "J_Tokei.exe"), File.ReadAllText("/J_Tokei.lnk"))
         Using again As New Form2
             again.Show()
             Assert.True(again.Chk_StartUp.Checked)
