@@ -41,21 +41,21 @@ Public Class Form2
 
         Dim Ox As Integer = Form1.Location.X
         Dim Oy As Integer = Form1.Location.Y
-        Dim Sw = Screen.GetBounds(Form1).Right
-        Dim Sh = Screen.GetBounds(Form1).Bottom
+        Dim ScreenRight = Screen.GetBounds(Form1).Right
+        Dim ScreenBottom = Screen.GetBounds(Form1).Bottom
 
         '-- Formを開く座標の決定
         Dim Dx As Integer
         ' If the dialog doesn't fit to the right of Form1 on its screen, it opens on the left with
         ' a 5 px gap.
-        If Me.Width > (Sw - Ox - Form1.Width) Then
+        If Me.Width > (ScreenRight - Ox - Form1.Width) Then
             Dx = (Ox - Me.Width - 5)
         Else
             Dx = (Ox + Form1.Width + 5)
         End If
 
         Dim Dy As Integer
-        If Oy > Sh - Me.Height Then
+        If Oy > ScreenBottom - Me.Height Then
             Dy = Oy + Form1.Height - Me.Height
         Else
             Dy = Oy
@@ -116,9 +116,9 @@ Public Class Form2
 
     Private Sub StartUp()
 
-        Dim BatPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Startup) & "\J_Tokei.lnk"
+        Dim LnkPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Startup) & "\J_Tokei.lnk"
 
-        If File.Exists(BatPath) Then
+        If File.Exists(LnkPath) Then
             Chk_StartUp.Checked = True
         End If
 
